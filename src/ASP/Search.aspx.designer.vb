@@ -8,6 +8,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Public Class pharmacy_search_aspx
     Inherits Global.Pharmacy_Search
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object

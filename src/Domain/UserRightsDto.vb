@@ -1,0 +1,4 @@
+Namespace Cylaza.Sysatro.CAS.Domain
+    Public Class UserRightsDto
+    End Class
+End Namespace
