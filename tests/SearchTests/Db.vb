@@ -41,4 +41,9 @@ Public Class Db
                 slno, billNo, billDate, ouCode, counter, patient, doctor, user, cacr, If(cacr = "I", "IP", "OP"), cancelled, If(collected, CObj(billDate), Nothing))
         If item IsNot Nothing Then Execute("INSERT INTO PBILLDETL VALUES (@p0, @p1)", slno, item)
     End Sub
+
+    ' A pending patient drug request of hospital H1 unless another status is given.
+    Public Shared Sub Request(slno As String, phCode As String, requestDate As Date, Optional status As String = "P")
+        Execute("INSERT INTO PATDRGREQMST VALUES (@p0, 'H1', @p1, @p2, 'IP', @p3)", slno, phCode, requestDate, status)
+    End Sub
 End Class

@@ -39,6 +39,12 @@ Public Class Site
         Return PostBack("btnShowData", values:=filters)
     End Function
 
+    ' The value of an input, by its control ID.
+    Public Function Value(id As String) As String
+        Dim input = Regex.Match(Page, $"<input [^>]*name=""{Regex.Escape(Prefix & id)}""[^>]*>").Value
+        Return WebUtility.HtmlDecode(Regex.Match(input, "value=""([^""]*)""").Groups(1).Value)
+    End Function
+
     ' The bill serial numbers of the grid's rows, in order.
     Public Function Bills() As String()
         Return Regex.Matches(Page, "data-slno='([^']*)'").Select(Function(m) m.Groups(1).Value).ToArray()
