@@ -9,7 +9,7 @@ fcgi_port=${FCGI_PORT:-9000}
 bash "$root/scripts/setup.sh"
 mkdir -p "$run"
 
-pg_ctlcluster 15 main start 2>/dev/null || true
+pg_ctlcluster 15 main start >/dev/null 2>&1 || true
 su postgres -c "psql -q -v ON_ERROR_STOP=1" <<SQL
 DROP DATABASE IF EXISTS pharmacy;
 DO \$\$ BEGIN IF NOT EXISTS (SELECT FROM pg_roles WHERE rolname = 'pharmacy') THEN CREATE ROLE pharmacy LOGIN PASSWORD 'pharmacy'; END IF; END \$\$;

@@ -3,7 +3,7 @@ Namespace Cylaza.Sysatro.CAS.Core
         ' Sends a request with no signed-in user to the sign-in page.
         Public Sub CheckSession()
             Dim context As HttpContext = HttpContext.Current
-            If context.Session Is Nothing OrElse Convert.ToString(context.Session("UserCode")) = "" Then
+            If Convert.ToString(context.Session("UserCode")) = "" Then
                 context.Response.Redirect("~/Login.aspx")
             End If
         End Sub
