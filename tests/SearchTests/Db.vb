@@ -15,14 +15,14 @@ Public Class Db
     End Sub
 
     ' Empties all but the menu master, then puts hospital H1 (outlet OU1 with pharmacy PH1), its users, doctors and patients.
-    Public Shared Sub Reset(Optional listAllOutlets As String = "N", Optional ipCreditPost As String = "N")
+    Public Shared Sub Reset(Optional listAllOutlets As String = "N")
         Execute("DELETE FROM PBILLDETL; DELETE FROM PBILLMAST; DELETE FROM PATDRGREQMST; DELETE FROM USERRIGHTS; DELETE FROM USERS; DELETE FROM DOCTOR;" &
                 " DELETE FROM PATIENT; DELETE FROM PHARMACY; DELETE FROM HOSPITALPARAM; DELETE FROM HOSPITALSETTINGS; DELETE FROM ACCOUNTPOST;" &
                 " DELETE FROM OPCONBILL; DELETE FROM DISCHARGEBILL;" &
                 " INSERT INTO USERS VALUES ('U1', 'ANNE'), ('U2', 'BOB'), ('U3', 'SUPERVISOR'); INSERT INTO DOCTOR VALUES ('D1', 'DR HOUSE'), ('D2', 'DR WHO');" &
                 " INSERT INTO PATIENT VALUES ('PT001', 'Mr.', 'JOHN SMITH', '9876543210', NULL), ('PT002', 'Mrs.', 'MARY JONES', '9123456780', NULL);" &
                 " INSERT INTO PHARMACY VALUES ('PH1', 'OU1'), ('PH2', 'OU2'); INSERT INTO HOSPITALSETTINGS VALUES ('H1', 2, '');")
-        Execute("INSERT INTO HOSPITALPARAM VALUES ('H1', @p0, @p1)", listAllOutlets, ipCreditPost)
+        Execute("INSERT INTO HOSPITALPARAM VALUES ('H1', @p0, 'N')", listAllOutlets)
     End Sub
 
     ' Gives the user the rights with these menu unique ids.
