@@ -8,6 +8,10 @@ port=${PORT:-8080}
 fcgi_port=${FCGI_PORT:-9000}
 bash "$root/scripts/setup.sh"
 mkdir -p "$run"
+for pidfile in "$run/fastcgi.pid" "$run/nginx.pid"; do
+  pid=$(cat "$pidfile" 2>/dev/null) && kill "$pid" 2>/dev/null && while kill -0 "$pid" 2>/dev/null; do sleep 0.2; done
+  rm -f "$pidfile"
+done
 
 pg_ctlcluster 15 main start >/dev/null 2>&1 || true
 su postgres -c "psql -q -v ON_ERROR_STOP=1" <<SQL
@@ -19,11 +23,6 @@ CREATE EXTENSION orafce;
 SQL
 PGPASSWORD=pharmacy psql -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -U pharmacy -d pharmacy -f "$root/src/App_Data/schema.sql"
 
-for pidfile in "$run/fastcgi.pid" "$run/nginx.pid"; do
-  [ -f "$pidfile" ] && kill "$(cat "$pidfile")" 2>/dev/null || true
-  rm -f "$pidfile"
-done
-sleep 1
 nohup fastcgi-mono-server4 /applications=/:"$root/src" /socket=tcp:127.0.0.1:$fcgi_port > "$run/fastcgi.log" 2>&1 &
 echo $! > "$run/fastcgi.pid"
 mkdir -p "$run/nginx"
@@ -49,8 +48,5 @@ http {
 }
 CONF
 nginx -c "$run/nginx.conf"
-for i in $(seq 1 60); do
-  curl -s -o /dev/null "http://127.0.0.1:$port/Login.aspx" && break
-  sleep 1
-done
+curl -sf -o /dev/null --retry 60 --retry-delay 1 --retry-connrefused "http://127.0.0.1:$port/Login.aspx"
 echo "Open http://127.0.0.1:$port/Login.aspx?UserCode=U1&UserName=ANNE&HoCode=H1&PHCode=OU1&PHCounter=C1&SepCashColl=N"
