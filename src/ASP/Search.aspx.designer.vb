@@ -970,7 +970,7 @@ Public Class pharmacy_search_aspx
         Dim Container As IDataItemContainer
         Dim target As Label = CType(sender, Label)
         Container = CType(target.BindingContainer, IDataItemContainer)
-        target.Text = Convert.ToString(FormatNumber(Convert.ToDecimal(Me.Eval("BMN_NETAMT")) + Convert.ToDecimal(Me.Eval("BMN_CESSCH")) + Convert.ToDecimal(Me.Eval("BMN_SALETAXCH")) + Convert.ToDecimal(Me.Eval("BMN_CESSCR")) + Convert.ToDecimal(Me.Eval("BMN_SALETAXCR")), 2), CultureInfo.CurrentCulture)
+        target.Text = Convert.ToString(FormatNumber(Convert.ToDecimal(Me.Eval("BMN_NETAMT")) + Convert.ToDecimal(Me.Eval("BMN_CESSCH")) + Convert.ToDecimal(Me.Eval("BMN_SALETAXCH")) + Convert.ToDecimal(Me.Eval("BMN_CESSCR")) + Convert.ToDecimal(Me.Eval("BMN_SALETAXCR")), Convert.ToInt32(decimalCount)), CultureInfo.CurrentCulture)
         target.ToolTip = Convert.ToString(FormatNumber(Convert.ToDecimal(Me.Eval("BMN_NETAMT")) + Convert.ToDecimal(Me.Eval("BMN_CESSCH")) + Convert.ToDecimal(Me.Eval("BMN_SALETAXCH")) + Convert.ToDecimal(Me.Eval("BMN_CESSCR")) + Convert.ToDecimal(Me.Eval("BMN_SALETAXCR")), Convert.ToInt32(decimalCount)), CultureInfo.CurrentCulture)
     End Sub
 

@@ -140,7 +140,10 @@ Public Class BillSearchTests
         Db.Bill("S2", Morning, ouCode:="OU2", counter:="C9")
         Db.Request("R1", "PH1", Morning)
         Db.Request("R2", "PH2", Morning)
+        Db.Execute("INSERT INTO HOSPITALPARAM VALUES ('H2', 'N', 'N')")
         Site.SignIn("U1", "ANNE")
+        ' The setting is the signed-in user's hospital's: another hospital's user opening the screen meanwhile keeps it.
+        Call New Site().SignIn("U2", "BOB", hoCode:="H2")
         Site.Search()
         Assert.Equal(2, Site.Bills().Length)
         Assert.Equal(2, Site.Summary()("Today's Bills"))
