@@ -1,4 +1,4 @@
-' Issue: bill search, grid, rights, paging, Clear and the day's summary.
+' The bill search: filters, grid, rights, paging, Clear and the day's summary.
 Public Class BillSearchTests
     Private ReadOnly Morning As Date = Date.Today.AddHours(9)
     Private ReadOnly Site As New Site

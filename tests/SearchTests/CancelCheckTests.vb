@@ -1,4 +1,4 @@
-' Issue: the cancel check, GetFAPostvalidation, called as the browser calls it.
+' The cancel check, GetFAPostvalidation, called as the browser calls it.
 Public Class CancelCheckTests
     Public Sub New()
         Db.Reset()

@@ -1,4 +1,4 @@
-' Issue: build, host and open the screen.
+' The built and hosted screen as a signed-in user opens it.
 Public Class OpenScreenTests
     Public Sub New()
         Db.Reset()
